@@ -265,10 +265,10 @@ Public Class Form1
             TestoSpool = TestoSpool & ListBox2.Items(i) & vbCrLf
         Next
         ' ASCII encoding writes characters outside ASCII as "?".
-        My.Computer.FileSystem.WriteAllText(CartellaOK_Geo & "\temp\OK_Info.TXT", TestoSpool, False, System.Text.Encoding.ASCII)
+        My.Computer.FileSystem.WriteAllText(CartellaOK_Geo & "\TEMP\OK_Info.TXT", TestoSpool, False, System.Text.Encoding.ASCII)
 
         Percorso = Environment.GetFolderPath(Environment.SpecialFolder.System)
-        Process.Start(Percorso & "\NOTEPAD.EXE", CartellaOK_Geo & "\temp\OK_Info.TXT")
+        Process.Start(Percorso & "\NOTEPAD.EXE", CartellaOK_Geo & "\TEMP\OK_Info.TXT")
 
     End Sub
 
@@ -319,7 +319,7 @@ Public Class Form1
             TestoSpool = TestoSpool & ListBox5.Items(i) & vbCrLf
         Next
         ' ListaMisurate and ListBox5_Click both overwrite OK_Info.TXT in the base folder.
-        ' ListBox2_Click uses the copy under temp.
+        ' ListBox2_Click uses the copy under TEMP.
         My.Computer.FileSystem.WriteAllText(CartellaOK_Geo & "\OK_Info.TXT", TestoSpool, False, System.Text.Encoding.ASCII)
 
         NameFile = CartellaOK_Geo & "\OK_Info.TXT"
