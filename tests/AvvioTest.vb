@@ -11,6 +11,25 @@ Public Class AvvioTest
     End Sub
 
     <Fact>
+    Sub AvvioConArgomenti_OgniParolaUnaVoce()
+        Using F As New Form1
+            F.Show()
+            Assert.Equal(Split(Command(), " "), F.ListBox3.Items.Cast(Of String))
+        End Using
+    End Sub
+
+    <Fact>
+    Sub Chiusura_SalvaIncludiMisurate()
+        Dim F = Ambiente.Apri()
+        Dim Scelta = Not F.CheckBox1.Checked
+        F.CheckBox1.Checked = Scelta
+        F.Close()
+        Using G = Ambiente.Apri()
+            Assert.Equal(Scelta, G.CheckBox1.Checked)
+        End Using
+    End Sub
+
+    <Fact>
     Sub Provincia_CaricaISuoiComuniESvuotaLeListe()
         Using F = Ambiente.Apri("H501")
             F.ListBox6.SelectedItem = "LT LATINA"
@@ -21,11 +40,25 @@ Public Class AvvioTest
         End Using
     End Sub
 
-    <Fact>
-    Sub Modulo_ParteEChiudeLaFinestra()
+    <Theory>
+    <InlineData("ToolStripButton2", "OK_TAFMIS.exe")>
+    <InlineData("ToolStripButton9", "OK_ESTRATTI.exe")>
+    <InlineData("ToolStripButton3", "OK_GeoMappa.exe")>
+    Sub ModuloOGeoMappa_ParteEChiudeLaFinestra(Pulsante As String, Programma As String)
         Dim F = Ambiente.Apri()
-        F.ToolStripButton9.PerformClick()
-        Assert.Contains("OK_ESTRATTI.exe", Ambiente.Avviato("OK_ESTRATTI.exe"))
+        F.ToolStrip2.Items(Pulsante).PerformClick()
+        Assert.NotEqual("", Ambiente.Avviato(Programma))
         Assert.True(F.IsDisposed)
+    End Sub
+
+    <Fact>
+    Sub Toolbar_VersioneDeskEFoto()
+        Using F = Ambiente.Apri()
+            Assert.Equal({"OKGeoETM versione 1.0.0.0"}, Ambiente.Messaggi(Sub() F.ToolStripButton14.PerformClick()))
+            F.ToolStripButton13.PerformClick()
+            Assert.Equal(Application.ExecutablePath, IO.File.ReadAllText(My.Computer.FileSystem.SpecialDirectories.Desktop & "/Gestione ETM+TAF+Mis.lnk"))
+            F.ToolStripButton8.PerformClick()
+            Assert.NotEqual("", Ambiente.Avviato("OK_SalvaIstantanea"))
+        End Using
     End Sub
 End Class
