@@ -14,11 +14,27 @@ Module StandIn
             Exit Sub
         End If
         Dim Testo As String = Join(Argomenti, " ")
-        If Argomenti.Length > 0 AndAlso IO.File.Exists(Argomenti(0)) Then Testo = Testo & vbCrLf & My.Computer.FileSystem.ReadAllText(Argomenti(0))
+        Dim Percorso As String = Nothing
+        If Argomenti.Length > 0 Then Percorso = Ritrova("/", Replace(Argomenti(0), "/", ""))
+        If Percorso IsNot Nothing Then Testo = Testo & vbCrLf & My.Computer.FileSystem.ReadAllText(Percorso)
         Dim Finestra As New Form With {.Text = IO.Path.GetFileName(Application.ExecutablePath), .Width = 600, .Height = 400}
         Finestra.Controls.Add(New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Both, .Dock = DockStyle.Fill, .Text = Testo})
         Application.Run(Finestra)
     End Sub
+
+    ' Mono's Process.Start drops the backslashes of an argument ("/root\OK_Geo\A.TXT" comes as
+    ' "/rootOK_GeoA.TXT"): finds the file under Cartella whose path, without separators, is Resto.
+    Function Ritrova(Cartella As String, Resto As String) As String
+        For Each Voce In IO.Directory.GetFileSystemEntries(Cartella)
+            Dim Nome As String = IO.Path.GetFileName(Voce)
+            If Resto = Nome AndAlso IO.File.Exists(Voce) Then Return Voce
+            If Resto.StartsWith(Nome) AndAlso Resto <> Nome AndAlso IO.Directory.Exists(Voce) Then
+                Dim Trovato As String = Ritrova(Voce, Mid(Resto, Len(Nome) + 1))
+                If Trovato IsNot Nothing Then Return Trovato
+            End If
+        Next
+        Return Nothing
+    End Function
 
 End Module
 
