@@ -5,9 +5,9 @@ set -e
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
 
-if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! command -v xdg-open >/dev/null || ! command -v xauth >/dev/null; then
+if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! command -v xauth >/dev/null; then
   apt-get update
-  DEBIAN_FRONTEND=noninteractive apt-get install -y mono-complete xvfb xauth xdg-utils
+  DEBIAN_FRONTEND=noninteractive apt-get install -y mono-complete xvfb xauth
 fi
 
 case "$1" in

@@ -6,7 +6,6 @@ Public Class Ambiente
     Implements IDisposable
 
     Public Shared ReadOnly Stubs As String = IO.Path.GetFullPath(AppDomain.CurrentDomain.BaseDirectory & "/../../../../stubs")
-    Public Shared ReadOnly Aperti As String = AppDomain.CurrentDomain.BaseDirectory & "/aperti.txt"
     Private ReadOnly Vecchie As New Dictionary(Of String, String)
 
     Public Sub New()
@@ -16,10 +15,8 @@ Public Class Ambiente
         Next
         IO.File.Copy(Base & "StandIn.exe", "/NOTEPAD.EXE", True)
         IO.File.Copy(Base & "Prosigle.txt", Application.StartupPath & "/Prosigle.txt", True)
-        ' OK_Estratti and the browser answer for the user: the estratto in OK_ESTRATTO (none: Cancel), the page opened.
+        ' OK_Estratti answers for the user: the estratto in OK_ESTRATTO (none: Cancel).
         Eseguibile(Application.StartupPath & "/OK_Estratti.exe", "[ -n ""$OK_ESTRATTO"" ] && printf '%s\r\n' ""$OK_ESTRATTO"" > ""$HOME/OK_Geo/TEMP/ESTRATTOASSOCIATO.txt""")
-        Eseguibile(Base & "browser.sh", "echo ""$1"" >> """ & Aperti & """")
-        Environment.SetEnvironmentVariable("BROWSER", Base & "browser.sh")
         For Each Chiave In {"DrivePregeoProg", "PregeoSiglaProvDiComp"}
             Vecchie(Chiave) = GetSetting("OK_GeoMappa", "Pregeo", Chiave, "")
         Next
