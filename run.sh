@@ -26,7 +26,7 @@ start)
   cp stubs/bin/Debug/net48/StandIn.exe /NOTEPAD.EXE
   # The two Pregeo settings that OK_GeoMappa writes, where Mono keeps them, when they are unset.
   reg="$HOME/.mono/registry/CurrentUser/software/vb and vba program settings/ok_geomappa/pregeo"
-  if [ ! -f "$reg/values.xml" ]; then
+  if ! grep -qs DrivePregeoProg "$reg/values.xml"; then
     mkdir -p "$reg"
     echo "<values><value name=\"DrivePregeoProg\" type=\"string\">$PWD/stubs</value><value name=\"PregeoSiglaProvDiComp\" type=\"string\">RM</value></values>" > "$reg/values.xml"
   fi
