@@ -71,9 +71,8 @@ Public Class Form1
 
     Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
         TornaAGeomappa()
-        ' Dispose does not raise FormClosing, so IncludiMisurate is saved only when the form is
-        ' closed normally, not when leaving through the toolbar buttons.
-        Me.Dispose()
+        ' Close raises FormClosing, which saves IncludiMisurate, and then disposes the form.
+        Me.Close()
     End Sub
 
     Private Sub Label6_Click(sender As Object, e As EventArgs) Handles Label6.Click
@@ -180,6 +179,7 @@ Public Class Form1
         End If
 
         If IO.File.Exists(Testo) Then
+            If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
             PictureBox1.Image = Image.FromFile(Testo)
             PictureBox1.Visible = True
         Else
@@ -275,7 +275,7 @@ Public Class Form1
     Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles ToolStripButton2.Click
         ModuloDaAttivare = "\OK_TAFMIS"
         AttivaModulo()
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 
@@ -350,10 +350,9 @@ Public Class Form1
         For i = 0 To ListBox3.Items.Count - 1
             TestoLista = TestoLista & ListBox3.Items(i) & vbCrLf
         Next
-        ' This is a substring test on all entries joined together, so a siglafoglio contained in
-        ' an existing entry is treated as a duplicate. Clicking an already listed commune does not
-        ' reload the fiduciali.
-        If InStr(TestoLista, siglafoglio) < 1 Then
+        ' Each entry is matched whole, between line breaks. Clicking an already listed commune does
+        ' not reload the fiduciali.
+        If InStr(vbCrLf & TestoLista, vbCrLf & siglafoglio & vbCrLf) < 1 Then
             ListBox3.Items.Add(siglafoglio)
         Else
             Exit Sub
@@ -376,22 +375,26 @@ Public Class Form1
     Private Sub ToolStripButton6_Click(sender As Object, e As EventArgs) Handles ToolStripButton6.Click
         ModuloDaAttivare = "OK_Monografie"
         AttivaModulo()
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 
     Private Sub ToolStripButton7_Click(sender As Object, e As EventArgs) Handles ToolStripButton7.Click
         ModuloDaAttivare = "OK_Misurate"
         AttivaModulo()
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub ToolStripButton8_Click(sender As Object, e As EventArgs) Handles ToolStripButton8.Click
 
-        ' The clipboard is cleared first so that only the Alt+PrintScreen capture of the active
-        ' window is there when OK_SalvaIstantanea starts. The tool is started without waiting.
+        ' The clipboard is cleared first so that only the capture of this window is there when
+        ' OK_SalvaIstantanea starts. The tool is started without waiting.
         Clipboard.Clear()
-        SendKeys.Send("%{PRTSC}")
+        Dim Foto As New Bitmap(Me.Width, Me.Height)
+        Using Disegno As Graphics = Graphics.FromImage(Foto)
+            Disegno.CopyFromScreen(Me.Location, Point.Empty, Me.Size)
+        End Using
+        Clipboard.SetImage(Foto)
         Process.Start(Application.StartupPath & "\OK_SalvaIstantanea")
 
     End Sub
@@ -399,7 +402,7 @@ Public Class Form1
     Private Sub ToolStripButton9_Click(sender As Object, e As EventArgs) Handles ToolStripButton9.Click
         ModuloDaAttivare = "OK_ESTRATTI"
         AttivaModulo()
-        Me.Dispose()
+        Me.Close()
 
 
     End Sub

@@ -58,6 +58,7 @@ Public Class AvvioTest
             F.ToolStripButton13.PerformClick()
             Assert.Equal(Application.ExecutablePath, IO.File.ReadAllText(My.Computer.FileSystem.SpecialDirectories.Desktop & "/Gestione ETM+TAF+Mis.lnk"))
             F.ToolStripButton8.PerformClick()
+            Assert.True(Clipboard.ContainsImage())
             Assert.NotEqual("", Ambiente.Avviato("OK_SalvaIstantanea"))
         End Using
     End Sub
