@@ -117,7 +117,7 @@ Public Class Form1
         Dim Testo As String = My.Computer.FileSystem.ReadAllText(CartellaOK_Geo & "\TEMP\ESTRATTOASSOCIATO.txt")
         Dim ImmPath As String
         Dim CodCom As String
-        Dim CodFoglio As String
+        Dim CodProvincia As String
         Dim sEstratto As Object
         Dim TestoEmp As String
 
@@ -186,28 +186,28 @@ Public Class Form1
             PictureBox1.Visible = False
         End If
 
-        'ESTRAGGO SIGLA + FOGLIO
+        'ESTRAGGO SIGLA + PROVINCIA
         '_______________________
         sEstratto = Split(CodCom, "|")
         ' In the first pipe-separated line of the EMP text, field 3 is the sigla and the first two
-        ' characters of field 2 are the code used below.
+        ' characters of field 2 are the province sigla used below.
         CodCom = sEstratto(3) 'SIGLA
         Label2.Text = "Comune di : " & CodCom
-        CodFoglio = Mid(sEstratto(2), 1, 2) 'FOGLIO
+        CodProvincia = Mid(sEstratto(2), 1, 2) 'PROVINCIA
 
         ListBox3.Items.Add(CodCom)
 
 
         ' This code is the two-character prefix of the _Comuni.dat file name. A lone "0" falls
         ' back to the province of PregeoSiglaProvDiComp.
-        If CodFoglio = "0" Then CodFoglio = Mid(LibrettoSplit.PregeoSiglaProvDiComp, 1, 2)
+        If CodProvincia = "0" Then CodProvincia = Mid(LibrettoSplit.PregeoSiglaProvDiComp, 1, 2)
 
-        Label3.Text = CodFoglio
+        Label3.Text = CodProvincia
 
         ' If the file is missing, ListBox4 keeps whatever it listed before.
-        If IO.File.Exists(DrivePregeoProg & "\pregeo\arch\" & CodFoglio & "_Comuni.dat") Then
+        If IO.File.Exists(DrivePregeoProg & "\pregeo\arch\" & CodProvincia & "_Comuni.dat") Then
 
-            TestoEmp = My.Computer.FileSystem.ReadAllText(DrivePregeoProg & "\pregeo\arch\" & CodFoglio & "_Comuni.dat")
+            TestoEmp = My.Computer.FileSystem.ReadAllText(DrivePregeoProg & "\pregeo\arch\" & CodProvincia & "_Comuni.dat")
 
             sEstratto = Split(TestoEmp, vbCrLf)
 
