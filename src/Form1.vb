@@ -115,7 +115,7 @@ Public Class Form1
         ListBox3.Items.Clear()
 
         Dim Testo As String = My.Computer.FileSystem.ReadAllText(CartellaOK_Geo & "\TEMP\ESTRATTOASSOCIATO.txt")
-        Dim ImmPath As String
+        Dim PercorsoEmp As String
         Dim CodCom As String
         Dim CodProvincia As String
         Dim sEstratto As Object
@@ -125,22 +125,22 @@ Public Class Form1
         sEstratto = Split(Testo, ".")
         ' The last dot-separated segment is replaced whole, so any trailing line break after the
         ' extension is dropped too. For example "C:\E\F12.txt" plus CRLF gives Testo
-        ' "C:\E\F12.PNG" and ImmPath "C:\E\F12.EMP".
+        ' "C:\E\F12.PNG" and PercorsoEmp "C:\E\F12.EMP".
         sEstratto(UBound(sEstratto)) = "PNG"
         Testo = Join(sEstratto, ".")
 
         sEstratto(UBound(sEstratto)) = "EMP"
-        ImmPath = Join(sEstratto, ".")
+        PercorsoEmp = Join(sEstratto, ".")
 
 
-        Label1.Text = ImmPath
+        Label1.Text = PercorsoEmp
         '_______________________________________________________
 
 
-        If IO.File.Exists(ImmPath) Then
-            TestoEmp = My.Computer.FileSystem.ReadAllText(ImmPath)
+        If IO.File.Exists(PercorsoEmp) Then
+            TestoEmp = My.Computer.FileSystem.ReadAllText(PercorsoEmp)
         Else
-            MsgBox("Il file : " & vbCrLf & ImmPath & vbCrLf & "NON esiste!")
+            MsgBox("Il file : " & vbCrLf & PercorsoEmp & vbCrLf & "NON esiste!")
             Exit Sub
         End If
         ' Estratto must be assigned before EsplodiEstratto runs, and Provincia is read only after
