@@ -173,8 +173,8 @@ Public Class Form1
         Next
         If ListBox1.Items.Count > 0 Then
 
-            Dim Per As Object = Split(ListBox1.Items(0), "|")
-            Label15.Text = Per(4) & "/" & Per(3)
+            Dim Campi As Object = Split(ListBox1.Items(0), "|")
+            Label15.Text = Campi(4) & "/" & Campi(3)
 
         End If
 
