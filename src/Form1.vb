@@ -344,7 +344,7 @@ Public Class Form1
         Dim i As Long
         Dim TestoLista As String
         ' Joins fields 1 and 2 of the clicked line, for example "A12" and "3" give "A123".
-        Dim siglafoglio As String = Trim(Valore(1) & Valore(2))
+        Dim SiglaComune As String = Trim(Valore(1) & Valore(2))
 
 
         For i = 0 To ListBox3.Items.Count - 1
@@ -352,8 +352,8 @@ Public Class Form1
         Next
         ' Each entry is matched whole, between line breaks. Clicking an already listed commune does
         ' not reload the fiduciali.
-        If InStr(vbCrLf & TestoLista, vbCrLf & siglafoglio & vbCrLf) < 1 Then
-            ListBox3.Items.Add(siglafoglio)
+        If InStr(vbCrLf & TestoLista, vbCrLf & SiglaComune & vbCrLf) < 1 Then
+            ListBox3.Items.Add(SiglaComune)
         Else
             Exit Sub
         End If
